@@ -17,11 +17,14 @@ Public Class Form1
     Dim p1y1, p2y1, p3y1, col1, col2, col3, col12, col13, col22, col23, col32, col33, p1yd, p2yd, p3yd, countn1, countn2, countn3, p1y2, p2y2, p3y2, p1y3, p2y3, p3y3, i, j,
         pN, i1, i2, i3 As Object
     Dim nam(8) As String
+    Dim started As Boolean
     ''' <summary>
-    ''' Every paint resets all reel state and restarts the three timers, then seq_create draws new
-    ''' picture orders.
+    ''' The first paint sets up all reel state, draws the picture orders with seq_create and starts
+    ''' the three timers. Later paints keep the running or finished spin.
     ''' </summary>
     Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+        If started Then Exit Sub
+        started = True
         nam(1) = "Alder"
         nam(2) = "Bram"
         nam(3) = "Corin"
@@ -144,6 +147,7 @@ Public Class Form1
             TextBox1.Text = nam(pic1no(col13))
 
         End If
+        gra.Dispose()
     End Sub
     Private Sub timer2_tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Timer2.Interval = speed2
@@ -187,6 +191,7 @@ Public Class Form1
 
 
         End If
+        gra.Dispose()
     End Sub
     Private Sub timer3_tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Interval = speed3
@@ -229,6 +234,7 @@ Public Class Form1
             TextBox3.Text = nam(pic3no(col33))
 
         End If
+        gra.Dispose()
 
     End Sub
     Private Sub Form1_MouseClick(sender As Object, e As MouseEventArgs) Handles MyBase.MouseClick

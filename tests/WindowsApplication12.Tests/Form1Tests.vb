@@ -60,6 +60,10 @@ Public Class Form1Tests
         Assert.True(Spinning())
         WaitForStop()
         AssertNames()
+        ' A later paint, as after a resize or an uncover, keeps the stopped reels and their names.
+        form.Refresh()
+        Assert.False(Spinning())
+        AssertNames()
     End Sub
 
     <Fact>
