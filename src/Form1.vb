@@ -12,10 +12,9 @@ Public Class Form1
     ''' </summary>
     Dim pic1no(8), pic2no(8), pic3no(8) As Object
     Dim speed1, speed2, speed3 As Single
-    Dim bmp1 As Bitmap
     Dim ds1, ds2, ds3 As Single
     Dim p1y1, p2y1, p3y1, col1, col2, col3, col12, col13, col22, col23, col32, col33, p1yd, p2yd, p3yd, countn1, countn2, countn3, p1y2, p2y2, p3y2, p1y3, p2y3, p3y3, i, j,
-        pN, i1, i2, i3 As Object
+        i1, i2, i3 As Object
     Dim nam(8) As String
     Dim started As Boolean
     ''' <summary>
@@ -121,8 +120,6 @@ Public Class Form1
         p1y2 = p1y1 - 300
         p1y3 = p1y1 - 600
 
-        pN = col1
-
         gra.DrawImage(bmp(pic1no(col1)), 1, p1y1, 400, 300)
 
         gra.DrawImage(bmp(pic1no(col12)), 1, p1y2, 400, 300)
@@ -173,7 +170,6 @@ Public Class Form1
         p2y2 = p2y1 - 300
         p2y3 = p2y1 - 600
 
-        pN = col2
         gra.DrawImage(bmp(pic2no(col2)), 1, p2y1, 400, 300)
         gra.DrawImage(bmp(pic2no(col22)), 1, p2y2, 400, 300)
         gra.DrawImage(bmp(pic2no(col23)), 1, p2y3, 400, 300)
@@ -218,7 +214,6 @@ Public Class Form1
         p3y2 = p3y1 - 300
         p3y3 = p3y1 - 600
 
-        pN = col3
         gra.DrawImage(bmp(pic3no(col3)), 1, p3y1, 400, 300)
         gra.DrawImage(bmp(pic3no(col32)), 1, p3y2, 400, 300)
         gra.DrawImage(bmp(pic3no(col33)), 1, p3y3, 400, 300)
