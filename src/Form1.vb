@@ -131,10 +131,10 @@ Public Class Form1
         ' 750 in steps of 5 within this one tick.
         If speed1 > 199 Then
 
-            For i2 = p1y1 To 750 Step 5
-                gra.DrawImage(bmp(pic1no(col1)), 1, i2, 400, 300)
-                gra.DrawImage(bmp(pic1no(col12)), 1, i2 - 300, 400, 300)
-                gra.DrawImage(bmp(pic1no(col13)), 1, i2 - 600, 400, 300)
+            For i1 = p1y1 To 750 Step 5
+                gra.DrawImage(bmp(pic1no(col1)), 1, i1, 400, 300)
+                gra.DrawImage(bmp(pic1no(col12)), 1, i1 - 300, 400, 300)
+                gra.DrawImage(bmp(pic1no(col13)), 1, i1 - 600, 400, 300)
 
             Next
 
