@@ -13,7 +13,7 @@ Public Class Form1
     Dim pic1no(8), pic2no(8), pic3no(8) As Object
     Dim speed1, speed2, speed3 As Single
     Dim ds1, ds2, ds3 As Single
-    Dim p1y1, p2y1, p3y1, col1, col2, col3, col12, col13, col22, col23, col32, col33, p1yd, p2yd, p3yd, countn1, countn2, countn3, p1y2, p2y2, p3y2, p1y3, p2y3, p3y3, i, j,
+    Dim p1y1, p2y1, p3y1, col1, col2, col3, col12, col13, col22, col23, col32, col33, p1yd, p2yd, p3yd, countn1, countn2, countn3, p1y2, p2y2, p3y2, p1y3, p2y3, p3y3, i,
         i1, i2, i3 As Object
     Dim nam(8) As String
     Dim started As Boolean
@@ -244,14 +244,11 @@ Public Class Form1
         For i = 1 To 8
             Randomize()
             ' Rnd is in [0, 1), so this gives 1 to 8.
-            j = Int(Rnd() * 8) + 1
-            pic1no(i) = j
+            pic1no(i) = Int(Rnd() * 8) + 1
             Randomize()
-            j = Int(Rnd() * 8) + 1
-            pic2no(i) = j
+            pic2no(i) = Int(Rnd() * 8) + 1
             Randomize()
-            j = Int(Rnd() * 8) + 1
-            pic3no(i) = j
+            pic3no(i) = Int(Rnd() * 8) + 1
         Next
 
 
